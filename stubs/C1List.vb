@@ -51,7 +51,7 @@ Namespace Global.C1.Win.C1List
             Next
         End Sub
 
-        ' One new row, the item's parts split by AddItemSeparator filling the columns in order.
+        ' A new row, the item's parts split by AddItemSeparator filling the columns in order.
         Public Sub AddItem(item As String)
             Rows.Add(item.Split(AddItemSeparator))
         End Sub

@@ -111,7 +111,7 @@ Public Class C1TrueDBGrid
 
     ' A bound column's header dropped on the group-by area groups by it too.
     Private Sub Drop(sender As Object, e As MouseEventArgs)
-        If down.Type = DataGridViewHitTestType.ColumnHeader AndAlso down.ColumnIndex < bound AndAlso
+        If down?.Type = DataGridViewHitTestType.ColumnHeader AndAlso down.ColumnIndex < bound AndAlso
             Panel1.ClientRectangle.Contains(Panel1.PointToClient(Cursor.Position)) AndAlso
             Not GroupedColumns.Contains(Columns(down.ColumnIndex)) Then GroupedColumns.Add(Columns(down.ColumnIndex))
     End Sub
